@@ -44,8 +44,8 @@ Public Class Form1
 
         X = 0
         For i = 0 To 3
-            ' Packs the digits into one number, e.g. 0,3,5,7 gives 357, so a leading zero does not
-            ' show in the give-up message.
+            ' Packs the digits into one number, e.g. 0,3,5,7 gives 357; the give-up message
+            ' shows it with four places, so a leading zero is not lost.
             X = X + pcNum(i) * 10 ^ (3 - i)
         Next i
 
@@ -58,7 +58,7 @@ Public Class Form1
                                    MessageBoxIcon.Question)
 
         If Result = Windows.Forms.DialogResult.Yes Then
-            MessageBox.Show("正解は" & X & "でした")
+            MessageBox.Show("正解は" & Format(X, "0000") & "でした")
             Application.Exit()
         End If
 
@@ -114,6 +114,10 @@ Public Class Form1
                         Exit For
                     End If
                 Next j
+
+                If an = False Then
+                    Exit For
+                End If
 
             Next i
 
