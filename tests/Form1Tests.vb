@@ -32,8 +32,13 @@ Public Class Form1Tests
         Dim form As New Form1
         form.Show()
         form.開始ToolStripMenuItem.PerformClick()
-        pc = CType(GetType(Form1).GetField("pcNum", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form), Integer())
+        pc = Digits(form)
         Return form
+    End Function
+
+    ' 隠された数字 (pcNum)
+    Private Function Digits(ByVal form As Form1) As Integer()
+        Return CType(GetType(Form1).GetField("pcNum", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form), Integer())
     End Function
 
     Private Function Guess(ByVal form As Form1, ByVal text As String) As List(Of String)
@@ -113,7 +118,7 @@ Public Class Form1Tests
                                    start.Stop()
                                    Dim form = CType(Application.OpenForms(0), Form1)
                                    form.開始ToolStripMenuItem.PerformClick()
-                                   pc = CType(GetType(Form1).GetField("pcNum", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form), Integer())
+                                   pc = Digits(form)
                                    ' 先頭が 0 の数字になるまで開始し直す
                                    For k = 1 To 1000
                                        If pc(0) = 0 Then Exit For
