@@ -69,6 +69,7 @@ Public Class Form1
         Dim j As Integer  '配列用変数(j)
         Dim temp As String
         Dim an As Boolean
+        Dim lastNum() As Char = CType(myNum.Clone(), Char())  '受け付けた前回の予想
 
         temp = TextBox1.Text
 
@@ -87,7 +88,8 @@ Public Class Form1
         Else
 
             For i = 0 To temp.Length - 1
-                ' myNum keeps the characters of the last guess entered, and 判定 scores those.
+                ' myNum keeps the characters of the last guess accepted, and 判定 scores those;
+                ' a rejected guess puts the one before back.
                 myNum(i) = temp(i)
 
                 If Not Char.IsDigit(myNum(i)) Then
@@ -120,6 +122,10 @@ Public Class Form1
                 End If
 
             Next i
+
+            If an = False Then
+                myNum = lastNum
+            End If
 
         End If
 
@@ -171,6 +177,7 @@ Public Class Form1
         resultdiag.Blow = blow
 
         resultdiag.ShowDialog()
+        resultdiag.Dispose()
 
         If hit = 4 Then
             Risult()
@@ -201,6 +208,9 @@ Public Class Form1
         If retry = Windows.Forms.DialogResult.No Then
             ' Closing the main form ends the application, because shutdown follows the main form.
             Me.Close()
+        Else
+            '新しい数字を選び、回数を 0 に戻す
+            開始ToolStripMenuItem_Click(Me, EventArgs.Empty)
         End If
 
     End Sub

@@ -97,8 +97,13 @@ Public Class Form1Tests
     Public Sub 正解すると回数の評価と再挑戦を聞く()
         Dim pc() As Integer = Nothing
         Using form = NewGame(pc)
-            Guess(form, String.Concat(pc))
             For n = 1 To 7
+                ' はいの後は新しい数字で 1回目から。n - 1 回外してから当てる
+                For k = 1 To n - 1
+                    Guess(form, String.Join("", pc(1), pc(2), pc(3), pc(0)))
+                    Assert.Equal({k & "回目 ヒット　0 ブロー　4"}, Answer(AddressOf form.判定ToolStripMenuItem.PerformClick))
+                Next
+                Guess(form, String.Concat(pc))
                 Dim rating = If(n <= 3, "あなたはすごい勘の持ち主です", If(n <= 6, "あなたは凡人並みです", "もう少し頑張りましょう"))
                 Dim seen = Answer(AddressOf form.判定ToolStripMenuItem.PerformClick,
                                DialogResult.OK, DialogResult.OK, If(n < 7, DialogResult.Yes, DialogResult.No))
