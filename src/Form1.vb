@@ -145,8 +145,8 @@ Public Class Form1
     End Sub
 
     Private Sub 判定ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 判定ToolStripMenuItem.Click
-        Dim i As Integer    'i体目
-        Dim y As Integer    'ｙ体目
+        Dim i As Integer    '予想の i 桁目
+        Dim y As Integer    '正解の y 桁目
 
         ' The counter goes up before scoring, so the first judgement is try 1; 開始 resets it to 0.
         n = n + 1
